@@ -89,9 +89,9 @@ Partial Class TH_CAY
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.Controls.Add(Me.Cay)
         Me.Controls.Add(Me.Th_Dang_the_hien)
         Me.Controls.Add(Me.Th_Chuoi_tra_cuu)
-        Me.Controls.Add(Me.Cay)
         Me.Name = "TH_CAY"
         Me.Size = New System.Drawing.Size(591, 558)
         Me.Th_Dang_the_hien.ResumeLayout(False)

@@ -151,7 +151,9 @@ Public Class TH_CAY
     End Sub
     '------------------------------------------------------------------------------
     Public Sub Xl_Tao_goc()
-
+        If Doi_tuong_chon IsNot Nothing Then
+            Xuat(Doi_tuong_chon)
+        End If
     End Sub
     '------------------------------------------------------------------------------
     Public ReadOnly Property Nut_chon() As TreeNode

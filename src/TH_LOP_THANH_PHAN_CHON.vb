@@ -62,6 +62,10 @@ Public Class TH_LOP_THANH_PHAN_CHON
         Me.Xuat(Danh_sach)
     End Sub
 #End Region
-
+    Private Sub Th_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Th.SelectedIndexChanged
+        If Thanh_phan_chon IsNot Nothing Then
+            RaiseEvent Chon_lop_doi_tuong(Lop_doi_tuong_chon)
+        End If
+    End Sub
 
 End Class
