@@ -206,6 +206,8 @@ Public Class TH_CAY
 
         ' Each call replaces the whole tree.
         Cay.Nodes.Clear()
+        ' Mono keeps a removed node as SelectedNode, so the selection is dropped by hand.
+        Cay.SelectedNode = Nothing
         ' Searches with no selected node use this list as their scope.
         Cay.Tag = Danh_sach 'Luu lại danh sách để tra cứu
         ' Search results pass False so the root list in Me.Tag survives and can be restored.

@@ -64,6 +64,9 @@ Public Class TH_CAY_Tests
         Assert.Equal("Sách Hai", Mo_ta(Cay))
         Tra_cuu(Cay, "")
         Assert.Equal(Goc, Mo_ta(Cay))
+        ' The rebuilt tree has no selection, so the search runs in the list shown.
+        Tra_cuu(Cay, "sách")
+        Assert.Equal("Sách Một,Sách Hai", Mo_ta(Cay))
         Tra_cuu(Cay, "//Sach_J3[")
         Assert.Equal("", Mo_ta(Cay))
     End Sub
