@@ -245,7 +245,10 @@ Public Class TH_CAY
             If Ts = "" Or Ts = "*" Then
                 'Hien thi goc
                 Dim Danh_sach As System.Collections.ArrayList = CType(Me.Tag, System.Collections.ArrayList)
-                Xuat(Danh_sach)
+                ' Before any root list is shown there is none to bring back, and the tree is left as it is.
+                If Danh_sach IsNot Nothing Then
+                    Xuat(Danh_sach)
+                End If
             ElseIf Ts.Contains("[") Then
                 'Tra cứu cả tập
                 Dim Danh_sach As System.Collections.ArrayList = MOL10.XL_DOI_TUONG.Tra_cuu_doi_tuong(Ts, Nothing)
@@ -256,10 +259,10 @@ Public Class TH_CAY
                     ' With a node selected, the search runs inside that object only.
                     Dim Danh_sach As System.Collections.ArrayList = Doi_tuong_chon.Tra_cuu(Ts)
                     Xuat(Danh_sach, False)
-                Else
+                ElseIf Me.Cay.Tag IsNot Nothing Then
                     ' With no selection, the search runs inside the list now shown. Repeated
                     ' searches therefore narrow the previous results until "" or "*" restores the
-                    ' root.
+                    ' root. Before any list is shown there is nothing to search, and the tree is left as it is.
                     Dim Danh_sach As System.Collections.ArrayList = MOL10.XL_DOI_TUONG.Tra_cuu_doi_tuong(Ts, CType(Me.Cay.Tag, System.Collections.ArrayList))
                     Xuat(Danh_sach, False)
                 End If

@@ -47,6 +47,10 @@ Public Class TH_CAY_Tests
     <Fact>
     Public Sub J3_Tra_cuu()
         Dim Cay As TH_CAY = Hien(Of TH_CAY)()
+        ' Before anything is shown, there is no root list to bring back and no list to search in.
+        Tra_cuu(Cay, "")
+        Tra_cuu(Cay, "sách")
+        Assert.Equal("", Mo_ta(Cay))
         Cay.Co_con = True
         Cay.Xuat(Doc_xml("<Kho_J3 Ten='Thư viện'><Sach_J3 Ma_so='J3_1' Ten='Sách Một'/>" &
                          "<Sach_J3 Ma_so='J3_2' Ten='Sách Hai'/><Bao_J3 Ten='Báo'/></Kho_J3>"))
