@@ -98,16 +98,15 @@ Public Class TH_CAY
     End Sub
     '------------------------------------------------------------------------------
     Private Sub Cay_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles Cay.AfterSelect
-        Dim Nut_chon As TreeNode = Cay.SelectedNode
         RaiseEvent Chon_doi_tuong(Doi_tuong_chon)
     End Sub
     '------------------------------------------------------------------------------
     Public Sub Xl_Cho_tra_cuu()
-        Tra_cuu = (Not (Tra_cuu))
+        Tra_cuu = Not Tra_cuu
     End Sub
     '------------------------------------------------------------------------------
     Public Sub Xl_Cho_chon_dang_the_hien()
-        Chon_dang_the_hien = (Not (Chon_dang_the_hien))
+        Chon_dang_the_hien = Not Chon_dang_the_hien
     End Sub
     '------------------------------------------------------------------------------
     Public Sub Xl_Khoi_tao_XML()
@@ -158,8 +157,7 @@ Public Class TH_CAY
     '------------------------------------------------------------------------------
     Public ReadOnly Property Nut_chon() As TreeNode
         Get
-            Dim Kq As TreeNode = Cay.SelectedNode
-            Return Kq
+            Return Cay.SelectedNode
         End Get
     End Property
     '------------------------------------------------------------------------------
