@@ -24,7 +24,7 @@ Partial Class TH_THUOC_TINH_QUAN_TRI
         Me.Th_Nguon = New System.Windows.Forms.TextBox()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.Th_Loai = New System.Windows.Forms.TextBox()
-        Me.d = New System.Windows.Forms.Label()
+        Me.Label3 = New System.Windows.Forms.Label()
         Me.Th_Duong_dan = New System.Windows.Forms.TextBox()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.Label5 = New System.Windows.Forms.Label()
@@ -80,16 +80,16 @@ Partial Class TH_THUOC_TINH_QUAN_TRI
         Me.Th_Loai.Size = New System.Drawing.Size(145, 24)
         Me.Th_Loai.TabIndex = 11
         '
-        'd
+        'Label3
         '
-        Me.d.AutoSize = True
-        Me.d.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.d.Location = New System.Drawing.Point(21, 13)
-        Me.d.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.d.Name = "d"
-        Me.d.Size = New System.Drawing.Size(36, 18)
-        Me.d.TabIndex = 10
-        Me.d.Text = "Loại"
+        Me.Label3.AutoSize = True
+        Me.Label3.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label3.Location = New System.Drawing.Point(21, 13)
+        Me.Label3.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(36, 18)
+        Me.Label3.TabIndex = 10
+        Me.Label3.Text = "Loại"
         '
         'Th_Duong_dan
         '
@@ -145,7 +145,7 @@ Partial Class TH_THUOC_TINH_QUAN_TRI
         Me.Controls.Add(Me.Th_Nguon)
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.Th_Loai)
-        Me.Controls.Add(Me.d)
+        Me.Controls.Add(Me.Label3)
         Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Margin = New System.Windows.Forms.Padding(4, 4, 4, 4)
         Me.Name = "TH_THUOC_TINH_QUAN_TRI"
@@ -159,7 +159,7 @@ Partial Class TH_THUOC_TINH_QUAN_TRI
     Friend WithEvents Th_Nguon As System.Windows.Forms.TextBox
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Th_Loai As System.Windows.Forms.TextBox
-    Friend WithEvents d As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Th_Duong_dan As System.Windows.Forms.TextBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label5 As System.Windows.Forms.Label
