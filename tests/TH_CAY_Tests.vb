@@ -1,16 +1,16 @@
 ''' <summary>
-''' The tree control and what it asks of MOL10 and LUU_TRU (jobs J1 to J8).
+''' The tree control and what it asks of MOL10 and LUU_TRU.
 ''' </summary>
 Public Class TH_CAY_Tests
     Inherits Co_so
 
     ' An's links run An -> Bình -> Cúc -> An; D has no Ten.
     Private Const Vong As String =
-        "<Goc_J1 Ten='Gốc'><A Ma_so='J1_A' Ten='An' Lien_ket='J1_B'/><B Ma_so='J1_B' Ten='Bình' Lien_ket='J1_C'/>" &
-        "<C Ma_so='J1_C' Ten='Cúc' Lien_ket='J1_A'/><D/></Goc_J1>"
+        "<Goc_Vong Ten='Gốc'><A Ma_so='Vong_A' Ten='An' Lien_ket='Vong_B'/><B Ma_so='Vong_B' Ten='Bình' Lien_ket='Vong_C'/>" &
+        "<C Ma_so='Vong_C' Ten='Cúc' Lien_ket='Vong_A'/><D/></Goc_Vong>"
 
     <Fact>
-    Public Sub J1_Cay_theo_con_lien_ket_thuan_nghich()
+    Public Sub Cay_theo_con_lien_ket_thuan_nghich()
         Dim Cay As TH_CAY = Hien(Of TH_CAY)()
         Dim Goc As XL_DOI_TUONG = Doc_xml(Vong)
         Dim An As New ArrayList From {Goc.Con(0)}
@@ -28,7 +28,7 @@ Public Class TH_CAY_Tests
     End Sub
 
     <Fact>
-    Public Sub J2_Chon_va_danh_dau()
+    Public Sub Chon_va_danh_dau()
         Dim Cay As TH_CAY = Hien(Of TH_CAY)()
         Dim Da_chon As New List(Of String)
         AddHandler Cay.Chon_doi_tuong, Sub(Doi_tuong) Da_chon.Add(Doi_tuong.Ten)
@@ -36,7 +36,7 @@ Public Class TH_CAY_Tests
         Cay.Xuat(Doc_xml(Vong))
         Con(Of TreeView)(Cay, "Cay").SelectedNode = Tim_nut(Cay, "Bình")
         Assert.Equal({"Bình"}, Da_chon)
-        Assert.Equal("J1_B", Cay.Doi_tuong_chon.Ma_so)
+        Assert.Equal("Vong_B", Cay.Doi_tuong_chon.Ma_so)
 
         Cay.Danh_dau = True
         Tim_nut(Cay, "Cúc").Checked = True
@@ -45,15 +45,15 @@ Public Class TH_CAY_Tests
     End Sub
 
     <Fact>
-    Public Sub J3_Tra_cuu()
+    Public Sub Hop_tra_cuu()
         Dim Cay As TH_CAY = Hien(Of TH_CAY)()
         ' Before anything is shown, there is no root list to bring back and no list to search in.
         Tra_cuu(Cay, "")
         Tra_cuu(Cay, "sách")
         Assert.Equal("", Mo_ta(Cay))
         Cay.Co_con = True
-        Cay.Xuat(Doc_xml("<Kho_J3 Ten='Thư viện'><Sach_J3 Ma_so='J3_1' Ten='Sách Một'/>" &
-                         "<Sach_J3 Ma_so='J3_2' Ten='Sách Hai'/><Bao_J3 Ten='Báo'/></Kho_J3>"))
+        Cay.Xuat(Doc_xml("<Kho_Tra_cuu Ten='Thư viện'><Sach_Tra_cuu Ma_so='Tra_cuu_1' Ten='Sách Một'/>" &
+                         "<Sach_Tra_cuu Ma_so='Tra_cuu_2' Ten='Sách Hai'/><Bao_Tra_cuu Ten='Báo'/></Kho_Tra_cuu>"))
         Const Goc As String = "Thư viện(Sách Một,Sách Hai,Báo)"
         Tra_cuu(Cay, "sách")
         Assert.Equal("Sách Một,Sách Hai", Mo_ta(Cay))
@@ -64,19 +64,19 @@ Public Class TH_CAY_Tests
         Con(Of TreeView)(Cay, "Cay").SelectedNode = Tim_nut(Cay, "Báo")
         Tra_cuu(Cay, "sách")
         Assert.Equal("", Mo_ta(Cay))
-        Tra_cuu(Cay, "//Sach_J3[@Ma_so='J3_2']")
+        Tra_cuu(Cay, "//Sach_Tra_cuu[@Ma_so='Tra_cuu_2']")
         Assert.Equal("Sách Hai", Mo_ta(Cay))
         Tra_cuu(Cay, "")
         Assert.Equal(Goc, Mo_ta(Cay))
         ' The rebuilt tree has no selection, so the search runs in the list shown.
         Tra_cuu(Cay, "sách")
         Assert.Equal("Sách Một,Sách Hai", Mo_ta(Cay))
-        Tra_cuu(Cay, "//Sach_J3[")
+        Tra_cuu(Cay, "//Sach_Tra_cuu[")
         Assert.Equal("", Mo_ta(Cay))
     End Sub
 
     <Fact>
-    Public Sub J4_Thuc_don_dong()
+    Public Sub Thuc_don_dong()
         Dim Cay As TH_CAY = Hien(Of TH_CAY)()
         Assert.Equal({"Cho tra cuu", "Cho chon dang the hien", "Khoi tao XML", "Doc cong", "Khoi tao thu muc", "Tao goc"},
                      Con(Of TreeView)(Cay, "Cay").ContextMenuStrip.Items.Cast(Of ToolStripItem).Select(Function(Muc) Muc.Text))
@@ -91,21 +91,21 @@ Public Class TH_CAY_Tests
 
     ' "Khoi tao XML" hands the chosen file to Doc and shows what it gives, if anything.
     <Fact>
-    Public Sub J5_Khoi_tao_XML()
+    Public Sub Khoi_tao_XML()
         Dim Cay As TH_CAY = Hien(Of TH_CAY)()
         Cay.Co_con = True
-        Cay.Xuat(Doc_xml("<Goc_J5 Ten='Một'><Con_J5 Ten='Hai'/></Goc_J5>"))
+        Cay.Xuat(Doc_xml("<Goc_XML Ten='Một'><Con_XML Ten='Hai'/></Goc_XML>"))
         Assert.Equal("Một(Hai)", Mo_ta(Cay))
-        Assert.Null(Doc_xml("<Goc_J5><Hong></Goc_J5>"))
+        Assert.Null(Doc_xml("<Goc_XML><Hong></Goc_XML>"))
     End Sub
 
     ' "Doc cong" hands the chosen folder to Doc_danh_sach and shows the list with forward links.
     <Fact>
-    Public Sub J6_Doc_cong()
-        Ghi("cong/b.xml", "<Tep_J6 Ma_so='J6_B' Ten='Bê'/>")
-        Ghi("cong/a.xml", "<Tep_J6 Ma_so='J6_A' Ten='A' Lien_ket='J6_B'/>")
-        Ghi("cong/hong.xml", "<Tep_J6>")
-        Ghi("cong/khac.txt", "<Tep_J6 Ten='Khác'/>")
+    Public Sub Doc_cong()
+        Ghi("cong/b.xml", "<Tep_Cong Ma_so='Cong_B' Ten='Bê'/>")
+        Ghi("cong/a.xml", "<Tep_Cong Ma_so='Cong_A' Ten='A' Lien_ket='Cong_B'/>")
+        Ghi("cong/hong.xml", "<Tep_Cong>")
+        Ghi("cong/khac.txt", "<Tep_Cong Ten='Khác'/>")
         Dim Cay As TH_CAY = Hien(Of TH_CAY)()
         Cay.Co_lien_ket_thuan = True
         Cay.Xuat(XL_DOI_TUONG.Doc_danh_sach(Path.Combine(Thu_muc_tam, "cong")))
@@ -114,7 +114,7 @@ Public Class TH_CAY_Tests
 
     ' "Khoi tao thu muc" hands the tag name and folder to Tiep_nhan_thu_muc_phan_cap.
     <Fact>
-    Public Sub J7_Khoi_tao_thu_muc()
+    Public Sub Khoi_tao_thu_muc()
         Dim Goc As String = Path.Combine(Thu_muc_tam, "goc")
         Directory.CreateDirectory(Path.Combine(Goc, "x", "y"))
         Directory.CreateDirectory(Path.Combine(Goc, "w"))
@@ -134,10 +134,10 @@ Public Class TH_CAY_Tests
     End Sub
 
     <Fact>
-    Public Sub J8_Tao_goc()
+    Public Sub Tao_goc()
         Dim Cay As TH_CAY = Hien(Of TH_CAY)()
         Cay.Co_con = True
-        Cay.Xuat(Doc_xml("<Goc_J8 Ten='Gốc'><A Ten='An'><B Ten='Bình'/></A></Goc_J8>"))
+        Cay.Xuat(Doc_xml("<Goc_Tao_goc Ten='Gốc'><A Ten='An'><B Ten='Bình'/></A></Goc_Tao_goc>"))
         Bam_thuc_don(Cay, "Tao goc")
         Assert.Equal("Gốc(An(Bình))", Mo_ta(Cay))
         Con(Of TreeView)(Cay, "Cay").SelectedNode = Tim_nut(Cay, "An")

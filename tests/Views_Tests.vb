@@ -1,6 +1,6 @@
 Imports System.Xml
 ''' <summary>
-''' The list, class, content and property views, and the example (jobs J9 to J16).
+''' The list, class, content and property views, and the example.
 ''' </summary>
 Public Class Views_Tests
     Inherits Co_so
@@ -12,7 +12,7 @@ Public Class Views_Tests
     End Function
 
     <Fact>
-    Public Sub J9_Danh_sach_bieu_tuong()
+    Public Sub Danh_sach_bieu_tuong()
         Dim Th As TH_DU_LIEU_DANH_SACH = Hien(Of TH_DU_LIEU_DANH_SACH)()
         Dim Danh_sach As New ArrayList
         For Each Ten As String In {"Một", "Hai", "Ba"}
@@ -24,7 +24,7 @@ Public Class Views_Tests
     End Sub
 
     <Fact>
-    Public Sub J10_Chon_lop()
+    Public Sub Chon_lop()
         Dim Th As TH_LOP_THANH_PHAN_CHON = Hien(Of TH_LOP_THANH_PHAN_CHON)()
         Dim Da_chon As XL_LOP_DOI_TUONG = Nothing
         AddHandler Th.Chon_lop_doi_tuong, Sub(Lop) Da_chon = Lop
@@ -41,7 +41,7 @@ Public Class Views_Tests
     End Sub
 
     <Fact>
-    Public Sub J11_Noi_dung_HTML()
+    Public Sub Noi_dung_HTML()
         Dim Th As TH_NOI_DUNG = Hien(Of TH_NOI_DUNG)()
         Dim Noi_dung As New XL_NOI_DUNG With {.Chuoi = "<html><body>Xin chào</body></html>"}
         Th.Noi_dung = Noi_dung
@@ -49,7 +49,7 @@ Public Class Views_Tests
     End Sub
 
     <Fact>
-    Public Sub J12_Noi_dung_RTF()
+    Public Sub Noi_dung_RTF()
         Dim Th As TH_NOI_DUNG_RTF = Hien(Of TH_NOI_DUNG_RTF)()
         Dim Hop As RichTextBox = Con(Of RichTextBox)(Th, "Th")
         Dim Noi_dung As New XL_NOI_DUNG With {.Chuoi = "{\rtf1\ansi Xin chao\par}"}
@@ -63,7 +63,7 @@ Public Class Views_Tests
     End Sub
 
     <Fact>
-    Public Sub J13_Thuoc_tinh_su_dung()
+    Public Sub Thuoc_tinh_su_dung()
         Dim Th As TH_THUOC_TINH_SU_DUNG = Hien(Of TH_THUOC_TINH_SU_DUNG)()
         Dim Doi_tuong As New XL_DOI_TUONG(Phan_tu("<Sach Ma_so='S1' Ten='Kiều' Ngay_tao_lap='2026-01-05' Tom_tat='Thơ'/>"))
         Th.Doi_tuong = Doi_tuong
@@ -78,7 +78,7 @@ Public Class Views_Tests
     End Sub
 
     <Fact>
-    Public Sub J14_Thuoc_tinh_quan_tri()
+    Public Sub Thuoc_tinh_quan_tri()
         Dim Th As TH_THUOC_TINH_QUAN_TRI = Hien(Of TH_THUOC_TINH_QUAN_TRI)()
         Dim Doi_tuong As New XL_DOI_TUONG(Phan_tu("<Sach Man_hinh='Doc' Nguon='kieu.rtf' Thu_muc_co_so='kho'/>"))
         Th.Doi_tuong = Doi_tuong
@@ -92,7 +92,7 @@ Public Class Views_Tests
     End Sub
 
     <Fact>
-    Public Sub J15_Thuoc_tinh_du_lieu()
+    Public Sub Thuoc_tinh_du_lieu()
         Dim Th As TH_THUOC_TINH_DU_LIEU = Hien(Of TH_THUOC_TINH_DU_LIEU)()
         Dim Du_lieu As New XL_DU_LIEU(Phan_tu("<Muc Ma_so='M1' Ngay_cap_nhat='2026-02-01'/>"))
         Th.Du_lieu = Du_lieu
@@ -104,7 +104,7 @@ Public Class Views_Tests
 
     ' The example is a window that stays open until the user closes it.
     <Fact>
-    Public Sub J16_Vi_du_mo_cua_so()
+    Public Sub Vi_du_mo_cua_so()
         Dim Tien_trinh As Process = Process.Start(New ProcessStartInfo("mono", Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "VI_DU.exe")) With {.UseShellExecute = False})
         Try
             Assert.False(Tien_trinh.WaitForExit(5000))
